@@ -111,7 +111,7 @@ Public Class Form1
         Me.Height = 487
 
         '画面の初期化
-        LotoNo0 = MySoft_Path & "\" & "-.bmp"
+        LotoNo0 = System.IO.Path.Combine(MySoft_Path, "-.bmp")
         ' The placeholder "-.bmp" must be in the startup folder. Image.FromFile throws if it is
         ' missing, and nothing in Form1_Load catches that.
         PictureBox1.Image = System.Drawing.Image.FromFile(LotoNo0)
@@ -1188,7 +1188,7 @@ Public Class Form1
                 'Loto0-1:ミニロト
                 If MiniLotoNO = "ON" Then
 
-                    Loto6 = Int(37 * Rnd()) + 1
+                    Loto6 = Int(31 * Rnd()) + 1
                     Dim strFile As String = System.IO.Path.GetFullPath(Loto6 & ".bmp")
                     PictureBox6.Image = System.Drawing.Image.FromFile(strFile)
 
@@ -1254,7 +1254,7 @@ Public Class Form1
                     'Loto0-2:ロト6
                     If Loto6NO = "ON" Then
 
-                        Loto7 = Int(43 * Rnd()) + 7
+                        Loto7 = Int(43 * Rnd()) + 1
                         Dim strFile As String = System.IO.Path.GetFullPath(Loto7 & ".bmp")
                         PictureBox7.Image = System.Drawing.Image.FromFile(strFile)
 
@@ -1811,7 +1811,7 @@ Public Class Form1
     ''' </summary>
     Private Sub CALLsetBMP()
 
-        LotoNo0 = MySoft_Path & "\" & "-.bmp"
+        LotoNo0 = System.IO.Path.Combine(MySoft_Path, "-.bmp")
         PictureBox1.Image = System.Drawing.Image.FromFile(LotoNo0)
         PictureBox2.Image = System.Drawing.Image.FromFile(LotoNo0)
         PictureBox3.Image = System.Drawing.Image.FromFile(LotoNo0)

@@ -33,7 +33,7 @@ Public Class Form1Tests
             Assert.False(started.Form.Button1.Enabled Or started.Form.Button5.Enabled)
             Assert.NotNull(started.Form.PictureBox7.Image)
         End Using
-        StartedForm.WriteIni(Enumerable.Repeat(#1/1/2020#, 5).ToArray(), left:=2500, top:=60, kaitenTim:=30)
+        StartedForm.WriteIni(left:=2500, top:=60, kaitenTim:=30)
         Using started As New StartedForm()
             Assert.Equal(0, started.Answered)
             Assert.Equal(10, started.Form.Left)

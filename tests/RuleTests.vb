@@ -53,7 +53,8 @@ Public Class RuleTests
                     Next
                     started.Run("Timer10_Tick")
                     Dim again = later <= checkedReels
-                    Assert.All(Enumerable.Range(1, 7), Sub(n) Assert.Equal(again AndAlso n = later, started.Timer(n).Enabled))
+                    Dim respun = If(again, later, 0)
+                    Assert.All(Enumerable.Range(1, 7), Sub(n) Assert.Equal(n = respun, started.Timer(n).Enabled))
                     Assert.Equal(again, started.Timer(10).Enabled)
                     If again Then Assert.Equal(2000, started.Timer(10).Interval)
                     started.Form.Button12.PerformClick()
@@ -92,7 +93,7 @@ Public Class RuleTests
 
     <Fact>
     Public Sub Ini_OfAnotherVersion_IsRewrittenWithTheCurrentOne()
-        StartedForm.WriteIni(Enumerable.Repeat(#1/1/2020#, 5).ToArray(), version:="Ver2020.01.01")
+        StartedForm.WriteIni(version:="Ver2020.01.01")
         Using started As New StartedForm()
             Assert.Equal(1, started.Answered)
             Assert.Equal(StartedForm.Version, started.Form.Label2.Text)
@@ -104,7 +105,7 @@ Public Class RuleTests
     <InlineData(8)>
     <InlineData(62)>
     Public Sub Ini_SpinTimeOutsideNineToSixtyOne_FallsBackToTwenty(kaitenTim As Integer)
-        StartedForm.WriteIni(Enumerable.Repeat(#1/1/2020#, 5).ToArray(), kaitenTim:=kaitenTim)
+        StartedForm.WriteIni(kaitenTim:=kaitenTim)
         Using started As New StartedForm()
             Assert.Equal(20D, started.Form.NumericUpDown1.Value)
         End Using

@@ -17,11 +17,13 @@ Friend Class StartedForm
     Private WithEvents Answerer As New Timer With {.Interval = 100}
 
     ''' <summary>
-    ''' Writes the INI file in the form SAVE_ini_File writes it.
+    ''' Writes the INI file in the form SAVE_ini_File writes it; by default all draws are past
+    ''' their cooldown.
     ''' </summary>
-    Public Shared Sub WriteIni(startTimes As Date(), Optional version As String = StartedForm.Version,
+    Public Shared Sub WriteIni(Optional startTimes As Date() = Nothing, Optional version As String = StartedForm.Version,
                                Optional left As Integer = 10, Optional top As Integer = 10,
                                Optional kaitenTim As Integer = 10)
+        If startTimes Is Nothing Then startTimes = Enumerable.Repeat(#1/1/2020#, 5).ToArray()
         Dim lines As New List(Of String) From {"[Version]", "Version=" & version, "[Window Positions]",
             "Left=" & left, "Top=" & top, "[StartTim1-5]"}
         For n = 1 To 5
@@ -34,13 +36,6 @@ Friend Class StartedForm
         lines.Add("[KaitenTim]")
         lines.Add("KaitenTim=" & kaitenTim)
         IO.File.WriteAllLines(IniPath, lines)
-    End Sub
-
-    ''' <summary>
-    ''' An INI file whose draws are all past their cooldown.
-    ''' </summary>
-    Public Shared Sub WriteIni()
-        WriteIni(Enumerable.Repeat(#1/1/2020#, 5).ToArray())
     End Sub
 
     ''' <summary>

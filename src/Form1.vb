@@ -9,7 +9,7 @@ Public Class Form1
     ''' </summary>
     Private LatestVer As String
     ''' <summary>
-    ''' Folder of the executable. The INI file and the "-.bmp" placeholder are read from here.
+    ''' Folder of the executable. The INI file and the reel images are read from here.
     ''' </summary>
     Private MySoft_Path As String = Application.StartupPath        'MySoft環境のパス
     Private MySoft_INI As String                                '環境関連を格納するPath+File名
@@ -34,13 +34,14 @@ Public Class Form1
     Private StartTim4 As DateTime 'くじ開始ﾎﾞﾀﾝを押した時
     Private StartTim5 As DateTime 'くじ開始ﾎﾞﾀﾝを押した時
     ''' <summary>
-    ''' Enabled state of each draw button as "True"/"False" text for the INI file.
+    ''' Enabled state of each draw button as "True"/"False" text for the INI file; "True" where
+    ''' the file lacks the key.
     ''' </summary>
-    Private ButtonV1 As String 'TEXT時
-    Private ButtonV2 As String 'TEXT時
-    Private ButtonV3 As String 'TEXT時
-    Private ButtonV4 As String 'TEXT時
-    Private ButtonV5 As String 'TEXT時
+    Private ButtonV1 As String = "True" 'TEXT時
+    Private ButtonV2 As String = "True" 'TEXT時
+    Private ButtonV3 As String = "True" 'TEXT時
+    Private ButtonV4 As String = "True" 'TEXT時
+    Private ButtonV5 As String = "True" 'TEXT時
     Private TextBK1 As String 'ﾎﾞﾀﾝの色
     Private TextBK2 As String 'ﾎﾞﾀﾝの色
     Private TextBK3 As String 'ﾎﾞﾀﾝの色
@@ -179,9 +180,10 @@ Public Class Form1
             While (sr.Peek() > -1)
                 'ファイルの中身を読み込む
                 commandVar = sr.ReadLine
-                ' Lines starting with "[" are section headers and are skipped. Keys are matched by
-                ' name only, so the order and grouping of sections do not matter.
-                If Mid(commandVar, 1, 1) <> "[" Then     '[]で囲まれた行はカテゴリ。処理している複数行データの区切りと判断
+                ' Lines starting with "[" are section headers and are skipped, as are lines
+                ' without "=". Keys are matched by name only, so the order and grouping of sections
+                ' do not matter.
+                If Mid(commandVar, 1, 1) <> "[" And commandVar.Contains(sepaVar) Then     '[]で囲まれた行はカテゴリ。処理している複数行データの区切りと判断
                     '   読み込んだ1行を区切る
                     partVar = commandVar.Split(sepaVar)
                     '   項目に「=」が含まれていることを考慮
@@ -428,40 +430,39 @@ Public Class Form1
         JiKan1_M = JiKan0.Month 'M
         JiKan1_D = JiKan0.Day 'D
         JiKan1_H = JiKan0.Hour 'H
-        ' Packs a time into one comparable number: year*1000000 + month*10000 + day*100 + hour.
-        ' For month 3, day 5 and hour 14, the last three terms give 30000 + 500 + 14 = 30514.
-        ' Minutes are dropped. The result fits an Integer only for years up to 2147.
-        JiKan1 = JiKan1_Y * 1000000 + JiKan1_M * 10000 + JiKan1_D * 100 + JiKan1_H
+        ' Counts whole hours since 1 January of year 1, so the difference of two counts is the
+        ' hours between them across days and months. Minutes are dropped.
+        JiKan1 = JiKan0.Ticks \ TimeSpan.TicksPerHour
 
         KuziKan1_Y = StartTim1.Year 'YYYY
         KuziKan1_M = StartTim1.Month 'M
         KuziKan1_D = StartTim1.Day 'D
         KuziKan1_H = StartTim1.Hour 'H
-        KuziKan1 = KuziKan1_Y * 1000000 + KuziKan1_M * 10000 + KuziKan1_D * 100 + KuziKan1_H
+        KuziKan1 = StartTim1.Ticks \ TimeSpan.TicksPerHour
 
         KuziKan2_Y = StartTim2.Year 'YYYY
         KuziKan2_M = StartTim2.Month 'M
         KuziKan2_D = StartTim2.Day 'D
         KuziKan2_H = StartTim2.Hour 'H
-        KuziKan2 = KuziKan2_Y * 1000000 + KuziKan2_M * 10000 + KuziKan2_D * 100 + KuziKan2_H
+        KuziKan2 = StartTim2.Ticks \ TimeSpan.TicksPerHour
 
         KuziKan3_Y = StartTim3.Year 'YYYY
         KuziKan3_M = StartTim3.Month 'M
         KuziKan3_D = StartTim3.Day 'D
         KuziKan3_H = StartTim3.Hour 'H
-        KuziKan3 = KuziKan3_Y * 1000000 + KuziKan3_M * 10000 + KuziKan3_D * 100 + KuziKan3_H
+        KuziKan3 = StartTim3.Ticks \ TimeSpan.TicksPerHour
 
         KuziKan4_Y = StartTim4.Year 'YYYY
         KuziKan4_M = StartTim4.Month 'M
         KuziKan4_D = StartTim4.Day 'D
         KuziKan4_H = StartTim4.Hour 'H
-        KuziKan4 = KuziKan4_Y * 1000000 + KuziKan4_M * 10000 + KuziKan4_D * 100 + KuziKan4_H
+        KuziKan4 = StartTim4.Ticks \ TimeSpan.TicksPerHour
 
         KuziKan5_Y = StartTim5.Year 'YYYY
         KuziKan5_M = StartTim5.Month 'M
         KuziKan5_D = StartTim5.Day 'D
         KuziKan5_H = StartTim5.Hour 'H
-        KuziKan5 = KuziKan5_Y * 1000000 + KuziKan5_M * 10000 + KuziKan5_D * 100 + KuziKan5_H
+        KuziKan5 = StartTim5.Ticks \ TimeSpan.TicksPerHour
 
         'Button1「くじ図開始 ボダン」
         If JiKan1 - KuziKan1 < 4 Then
@@ -878,10 +879,11 @@ Public Class Form1
         If NoZ3 = "ON" Then
 
             Loto1 = Int(10 * Rnd()) + 0
-            ' The image name is the number itself, so 7 gives "7.bmp". The name is resolved
-            ' against the current directory, while the "-.bmp" placeholder comes from the startup
-            ' path. A missing file makes Image.FromFile throw.
-            Dim strFile As String = System.IO.Path.GetFullPath(Loto1 & ".bmp")
+            ' The image name is the number itself, so 7 gives "7.bmp", read from the startup
+            ' folder like the "-.bmp" placeholder. The image it replaces is disposed first. A
+            ' missing file makes Image.FromFile throw.
+            Dim strFile As String = System.IO.Path.Combine(MySoft_Path, Loto1 & ".bmp")
+            PictureBox1.Image?.Dispose()
             PictureBox1.Image = System.Drawing.Image.FromFile(strFile)
 
         Else
@@ -889,7 +891,8 @@ Public Class Form1
             If NoZ4 = "ON" Then
 
                 Loto1 = Int(10 * Rnd()) + 0
-                Dim strFile As String = System.IO.Path.GetFullPath(Loto1 & ".bmp")
+                Dim strFile As String = System.IO.Path.Combine(MySoft_Path, Loto1 & ".bmp")
+                PictureBox1.Image?.Dispose()
                 PictureBox1.Image = System.Drawing.Image.FromFile(strFile)
 
             Else
@@ -899,7 +902,8 @@ Public Class Form1
                 If MiniLotoNO = "ON" Then
 
                     Loto1 = Int(31 * Rnd()) + 1
-                    Dim strFile As String = System.IO.Path.GetFullPath(Loto1 & ".bmp")
+                    Dim strFile As String = System.IO.Path.Combine(MySoft_Path, Loto1 & ".bmp")
+                    PictureBox1.Image?.Dispose()
                     PictureBox1.Image = System.Drawing.Image.FromFile(strFile)
 
                 Else
@@ -907,7 +911,8 @@ Public Class Form1
                     If Loto6NO = "ON" Then
 
                         Loto1 = Int(43 * Rnd()) + 1
-                        Dim strFile As String = System.IO.Path.GetFullPath(Loto1 & ".bmp")
+                        Dim strFile As String = System.IO.Path.Combine(MySoft_Path, Loto1 & ".bmp")
+                        PictureBox1.Image?.Dispose()
                         PictureBox1.Image = System.Drawing.Image.FromFile(strFile)
 
                     Else
@@ -915,7 +920,8 @@ Public Class Form1
                         If Loto7NO = "ON" Then
 
                             Loto1 = Int(37 * Rnd()) + 1
-                            Dim strFile As String = System.IO.Path.GetFullPath(Loto1 & ".bmp")
+                            Dim strFile As String = System.IO.Path.Combine(MySoft_Path, Loto1 & ".bmp")
+                            PictureBox1.Image?.Dispose()
                             PictureBox1.Image = System.Drawing.Image.FromFile(strFile)
 
                         End If
@@ -939,7 +945,8 @@ Public Class Form1
         If NoZ3 = "ON" Then
 
             Loto2 = Int(10 * Rnd()) + 0
-            Dim strFile As String = System.IO.Path.GetFullPath(Loto2 & ".bmp")
+            Dim strFile As String = System.IO.Path.Combine(MySoft_Path, Loto2 & ".bmp")
+            PictureBox2.Image?.Dispose()
             PictureBox2.Image = System.Drawing.Image.FromFile(strFile)
 
         Else
@@ -947,7 +954,8 @@ Public Class Form1
             If NoZ4 = "ON" Then
 
                 Loto2 = Int(10 * Rnd()) + 0
-                Dim strFile As String = System.IO.Path.GetFullPath(Loto2 & ".bmp")
+                Dim strFile As String = System.IO.Path.Combine(MySoft_Path, Loto2 & ".bmp")
+                PictureBox2.Image?.Dispose()
                 PictureBox2.Image = System.Drawing.Image.FromFile(strFile)
 
             Else
@@ -957,7 +965,8 @@ Public Class Form1
                 If MiniLotoNO = "ON" Then
 
                     Loto2 = Int(31 * Rnd()) + 1
-                    Dim strFile As String = System.IO.Path.GetFullPath(Loto2 & ".bmp")
+                    Dim strFile As String = System.IO.Path.Combine(MySoft_Path, Loto2 & ".bmp")
+                    PictureBox2.Image?.Dispose()
                     PictureBox2.Image = System.Drawing.Image.FromFile(strFile)
 
                 Else
@@ -965,7 +974,8 @@ Public Class Form1
                     If Loto6NO = "ON" Then
 
                         Loto2 = Int(43 * Rnd()) + 1
-                        Dim strFile As String = System.IO.Path.GetFullPath(Loto2 & ".bmp")
+                        Dim strFile As String = System.IO.Path.Combine(MySoft_Path, Loto2 & ".bmp")
+                        PictureBox2.Image?.Dispose()
                         PictureBox2.Image = System.Drawing.Image.FromFile(strFile)
 
                     Else
@@ -973,7 +983,8 @@ Public Class Form1
                         If Loto7NO = "ON" Then
 
                             Loto2 = Int(37 * Rnd()) + 1
-                            Dim strFile As String = System.IO.Path.GetFullPath(Loto2 & ".bmp")
+                            Dim strFile As String = System.IO.Path.Combine(MySoft_Path, Loto2 & ".bmp")
+                            PictureBox2.Image?.Dispose()
                             PictureBox2.Image = System.Drawing.Image.FromFile(strFile)
 
                         End If
@@ -997,7 +1008,8 @@ Public Class Form1
         If NoZ3 = "ON" Then
 
             Loto3 = Int(10 * Rnd()) + 0
-            Dim strFile As String = System.IO.Path.GetFullPath(Loto3 & ".bmp")
+            Dim strFile As String = System.IO.Path.Combine(MySoft_Path, Loto3 & ".bmp")
+            PictureBox3.Image?.Dispose()
             PictureBox3.Image = System.Drawing.Image.FromFile(strFile)
 
         Else
@@ -1005,7 +1017,8 @@ Public Class Form1
             If NoZ4 = "ON" Then
 
                 Loto3 = Int(10 * Rnd()) + 0
-                Dim strFile As String = System.IO.Path.GetFullPath(Loto3 & ".bmp")
+                Dim strFile As String = System.IO.Path.Combine(MySoft_Path, Loto3 & ".bmp")
+                PictureBox3.Image?.Dispose()
                 PictureBox3.Image = System.Drawing.Image.FromFile(strFile)
 
             Else
@@ -1015,7 +1028,8 @@ Public Class Form1
                 If MiniLotoNO = "ON" Then
 
                     Loto3 = Int(31 * Rnd()) + 1
-                    Dim strFile As String = System.IO.Path.GetFullPath(Loto3 & ".bmp")
+                    Dim strFile As String = System.IO.Path.Combine(MySoft_Path, Loto3 & ".bmp")
+                    PictureBox3.Image?.Dispose()
                     PictureBox3.Image = System.Drawing.Image.FromFile(strFile)
 
                 Else
@@ -1023,7 +1037,8 @@ Public Class Form1
                     If Loto6NO = "ON" Then
 
                         Loto3 = Int(43 * Rnd()) + 1
-                        Dim strFile As String = System.IO.Path.GetFullPath(Loto3 & ".bmp")
+                        Dim strFile As String = System.IO.Path.Combine(MySoft_Path, Loto3 & ".bmp")
+                        PictureBox3.Image?.Dispose()
                         PictureBox3.Image = System.Drawing.Image.FromFile(strFile)
 
                     Else
@@ -1031,7 +1046,8 @@ Public Class Form1
                         If Loto7NO = "ON" Then
 
                             Loto3 = Int(37 * Rnd()) + 1
-                            Dim strFile As String = System.IO.Path.GetFullPath(Loto3 & ".bmp")
+                            Dim strFile As String = System.IO.Path.Combine(MySoft_Path, Loto3 & ".bmp")
+                            PictureBox3.Image?.Dispose()
                             PictureBox3.Image = System.Drawing.Image.FromFile(strFile)
 
                         End If
@@ -1055,7 +1071,8 @@ Public Class Form1
         If NoZ3 = "ON" Then
 
             Loto4 = Int(10 * Rnd()) + 0
-            Dim strFile As String = System.IO.Path.GetFullPath(Loto4 & ".bmp")
+            Dim strFile As String = System.IO.Path.Combine(MySoft_Path, Loto4 & ".bmp")
+            PictureBox4.Image?.Dispose()
             PictureBox4.Image = System.Drawing.Image.FromFile(strFile)
 
         Else
@@ -1063,7 +1080,8 @@ Public Class Form1
             If NoZ4 = "ON" Then
 
                 Loto4 = Int(10 * Rnd()) + 0
-                Dim strFile As String = System.IO.Path.GetFullPath(Loto4 & ".bmp")
+                Dim strFile As String = System.IO.Path.Combine(MySoft_Path, Loto4 & ".bmp")
+                PictureBox4.Image?.Dispose()
                 PictureBox4.Image = System.Drawing.Image.FromFile(strFile)
 
             Else
@@ -1073,7 +1091,8 @@ Public Class Form1
                 If MiniLotoNO = "ON" Then
 
                     Loto4 = Int(31 * Rnd()) + 1
-                    Dim strFile As String = System.IO.Path.GetFullPath(Loto4 & ".bmp")
+                    Dim strFile As String = System.IO.Path.Combine(MySoft_Path, Loto4 & ".bmp")
+                    PictureBox4.Image?.Dispose()
                     PictureBox4.Image = System.Drawing.Image.FromFile(strFile)
 
                 Else
@@ -1081,7 +1100,8 @@ Public Class Form1
                     If Loto6NO = "ON" Then
 
                         Loto4 = Int(43 * Rnd()) + 1
-                        Dim strFile As String = System.IO.Path.GetFullPath(Loto4 & ".bmp")
+                        Dim strFile As String = System.IO.Path.Combine(MySoft_Path, Loto4 & ".bmp")
+                        PictureBox4.Image?.Dispose()
                         PictureBox4.Image = System.Drawing.Image.FromFile(strFile)
 
                     Else
@@ -1089,7 +1109,8 @@ Public Class Form1
                         If Loto7NO = "ON" Then
 
                             Loto4 = Int(37 * Rnd()) + 1
-                            Dim strFile As String = System.IO.Path.GetFullPath(Loto4 & ".bmp")
+                            Dim strFile As String = System.IO.Path.Combine(MySoft_Path, Loto4 & ".bmp")
+                            PictureBox4.Image?.Dispose()
                             PictureBox4.Image = System.Drawing.Image.FromFile(strFile)
 
                         End If
@@ -1113,7 +1134,8 @@ Public Class Form1
         If NoZ3 = "ON" Then
 
             Loto5 = Int(10 * Rnd()) + 0
-            Dim strFile As String = System.IO.Path.GetFullPath(Loto5 & ".bmp")
+            Dim strFile As String = System.IO.Path.Combine(MySoft_Path, Loto5 & ".bmp")
+            PictureBox5.Image?.Dispose()
             PictureBox5.Image = System.Drawing.Image.FromFile(strFile)
 
         Else
@@ -1121,7 +1143,8 @@ Public Class Form1
             If NoZ4 = "ON" Then
 
                 Loto5 = Int(10 * Rnd()) + 0
-                Dim strFile As String = System.IO.Path.GetFullPath(Loto5 & ".bmp")
+                Dim strFile As String = System.IO.Path.Combine(MySoft_Path, Loto5 & ".bmp")
+                PictureBox5.Image?.Dispose()
                 PictureBox5.Image = System.Drawing.Image.FromFile(strFile)
 
             Else
@@ -1131,7 +1154,8 @@ Public Class Form1
                 If MiniLotoNO = "ON" Then
 
                     Loto5 = Int(31 * Rnd()) + 1
-                    Dim strFile As String = System.IO.Path.GetFullPath(Loto5 & ".bmp")
+                    Dim strFile As String = System.IO.Path.Combine(MySoft_Path, Loto5 & ".bmp")
+                    PictureBox5.Image?.Dispose()
                     PictureBox5.Image = System.Drawing.Image.FromFile(strFile)
 
                 Else
@@ -1139,7 +1163,8 @@ Public Class Form1
                     If Loto6NO = "ON" Then
 
                         Loto5 = Int(43 * Rnd()) + 1
-                        Dim strFile As String = System.IO.Path.GetFullPath(Loto5 & ".bmp")
+                        Dim strFile As String = System.IO.Path.Combine(MySoft_Path, Loto5 & ".bmp")
+                        PictureBox5.Image?.Dispose()
                         PictureBox5.Image = System.Drawing.Image.FromFile(strFile)
 
                     Else
@@ -1147,7 +1172,8 @@ Public Class Form1
                         If Loto7NO = "ON" Then
 
                             Loto5 = Int(37 * Rnd()) + 1
-                            Dim strFile As String = System.IO.Path.GetFullPath(Loto5 & ".bmp")
+                            Dim strFile As String = System.IO.Path.Combine(MySoft_Path, Loto5 & ".bmp")
+                            PictureBox5.Image?.Dispose()
                             PictureBox5.Image = System.Drawing.Image.FromFile(strFile)
 
                         End If
@@ -1171,7 +1197,8 @@ Public Class Form1
         If NoZ3 = "ON" Then
 
             Loto6 = Int(10 * Rnd()) + 0
-            Dim strFile As String = System.IO.Path.GetFullPath(Loto6 & ".bmp")
+            Dim strFile As String = System.IO.Path.Combine(MySoft_Path, Loto6 & ".bmp")
+            PictureBox6.Image?.Dispose()
             PictureBox6.Image = System.Drawing.Image.FromFile(strFile)
 
         Else
@@ -1179,7 +1206,8 @@ Public Class Form1
             If NoZ4 = "ON" Then
 
                 Loto6 = Int(10 * Rnd()) + 0
-                Dim strFile As String = System.IO.Path.GetFullPath(Loto6 & ".bmp")
+                Dim strFile As String = System.IO.Path.Combine(MySoft_Path, Loto6 & ".bmp")
+                PictureBox6.Image?.Dispose()
                 PictureBox6.Image = System.Drawing.Image.FromFile(strFile)
 
             Else
@@ -1189,7 +1217,8 @@ Public Class Form1
                 If MiniLotoNO = "ON" Then
 
                     Loto6 = Int(31 * Rnd()) + 1
-                    Dim strFile As String = System.IO.Path.GetFullPath(Loto6 & ".bmp")
+                    Dim strFile As String = System.IO.Path.Combine(MySoft_Path, Loto6 & ".bmp")
+                    PictureBox6.Image?.Dispose()
                     PictureBox6.Image = System.Drawing.Image.FromFile(strFile)
 
                 Else
@@ -1197,7 +1226,8 @@ Public Class Form1
                     If Loto6NO = "ON" Then
 
                         Loto6 = Int(43 * Rnd()) + 1
-                        Dim strFile As String = System.IO.Path.GetFullPath(Loto6 & ".bmp")
+                        Dim strFile As String = System.IO.Path.Combine(MySoft_Path, Loto6 & ".bmp")
+                        PictureBox6.Image?.Dispose()
                         PictureBox6.Image = System.Drawing.Image.FromFile(strFile)
 
                     Else
@@ -1205,7 +1235,8 @@ Public Class Form1
                         If Loto7NO = "ON" Then
 
                             Loto6 = Int(37 * Rnd()) + 1
-                            Dim strFile As String = System.IO.Path.GetFullPath(Loto6 & ".bmp")
+                            Dim strFile As String = System.IO.Path.Combine(MySoft_Path, Loto6 & ".bmp")
+                            PictureBox6.Image?.Dispose()
                             PictureBox6.Image = System.Drawing.Image.FromFile(strFile)
 
                         End If
@@ -1229,7 +1260,8 @@ Public Class Form1
         If NoZ3 = "ON" Then
 
             Loto7 = Int(10 * Rnd()) + 0
-            Dim strFile As String = System.IO.Path.GetFullPath(Loto7 & ".bmp")
+            Dim strFile As String = System.IO.Path.Combine(MySoft_Path, Loto7 & ".bmp")
+            PictureBox7.Image?.Dispose()
             PictureBox7.Image = System.Drawing.Image.FromFile(strFile)
 
         Else
@@ -1237,7 +1269,8 @@ Public Class Form1
             If NoZ4 = "ON" Then
 
                 Loto7 = Int(10 * Rnd()) + 0
-                Dim strFile As String = System.IO.Path.GetFullPath(Loto7 & ".bmp")
+                Dim strFile As String = System.IO.Path.Combine(MySoft_Path, Loto7 & ".bmp")
+                PictureBox7.Image?.Dispose()
                 PictureBox7.Image = System.Drawing.Image.FromFile(strFile)
 
             Else
@@ -1247,7 +1280,8 @@ Public Class Form1
                 If MiniLotoNO = "ON" Then
 
                     Loto7 = Int(31 * Rnd()) + 1
-                    Dim strFile As String = System.IO.Path.GetFullPath(Loto7 & ".bmp")
+                    Dim strFile As String = System.IO.Path.Combine(MySoft_Path, Loto7 & ".bmp")
+                    PictureBox7.Image?.Dispose()
                     PictureBox7.Image = System.Drawing.Image.FromFile(strFile)
 
                 Else
@@ -1255,7 +1289,8 @@ Public Class Form1
                     If Loto6NO = "ON" Then
 
                         Loto7 = Int(43 * Rnd()) + 1
-                        Dim strFile As String = System.IO.Path.GetFullPath(Loto7 & ".bmp")
+                        Dim strFile As String = System.IO.Path.Combine(MySoft_Path, Loto7 & ".bmp")
+                        PictureBox7.Image?.Dispose()
                         PictureBox7.Image = System.Drawing.Image.FromFile(strFile)
 
                     Else
@@ -1263,7 +1298,8 @@ Public Class Form1
                         If Loto7NO = "ON" Then
 
                             Loto7 = Int(37 * Rnd()) + 1
-                            Dim strFile As String = System.IO.Path.GetFullPath(Loto7 & ".bmp")
+                            Dim strFile As String = System.IO.Path.Combine(MySoft_Path, Loto7 & ".bmp")
+                            PictureBox7.Image?.Dispose()
                             PictureBox7.Image = System.Drawing.Image.FromFile(strFile)
 
                         End If
@@ -1336,25 +1372,32 @@ Public Class Form1
                 ' Redraws reels 1 to 4, and the last reel of the chosen game, from the stored
                 ' numbers. A reel restarted by the duplicate check keeps changing until the next
                 ' Timer10 tick.
-                Dim strFile As String = System.IO.Path.GetFullPath(Loto1 & ".bmp")
+                Dim strFile As String = System.IO.Path.Combine(MySoft_Path, Loto1 & ".bmp")
+                PictureBox1.Image?.Dispose()
                 PictureBox1.Image = System.Drawing.Image.FromFile(strFile)
-                Dim strFile1 As String = System.IO.Path.GetFullPath(Loto2 & ".bmp")
+                Dim strFile1 As String = System.IO.Path.Combine(MySoft_Path, Loto2 & ".bmp")
+                PictureBox2.Image?.Dispose()
                 PictureBox2.Image = System.Drawing.Image.FromFile(strFile1)
-                Dim strFile2 As String = System.IO.Path.GetFullPath(Loto3 & ".bmp")
+                Dim strFile2 As String = System.IO.Path.Combine(MySoft_Path, Loto3 & ".bmp")
+                PictureBox3.Image?.Dispose()
                 PictureBox3.Image = System.Drawing.Image.FromFile(strFile2)
-                Dim strFile3 As String = System.IO.Path.GetFullPath(Loto4 & ".bmp")
+                Dim strFile3 As String = System.IO.Path.Combine(MySoft_Path, Loto4 & ".bmp")
+                PictureBox4.Image?.Dispose()
                 PictureBox4.Image = System.Drawing.Image.FromFile(strFile3)
 
                 If RadioButton1.Checked = True Then
-                    Dim strFile4 As String = System.IO.Path.GetFullPath(Loto5 & ".bmp")
+                    Dim strFile4 As String = System.IO.Path.Combine(MySoft_Path, Loto5 & ".bmp")
+                    PictureBox5.Image?.Dispose()
                     PictureBox5.Image = System.Drawing.Image.FromFile(strFile4)
                 Else
                     If RadioButton2.Checked = True Then
-                        Dim strFile5 As String = System.IO.Path.GetFullPath(Loto6 & ".bmp")
+                        Dim strFile5 As String = System.IO.Path.Combine(MySoft_Path, Loto6 & ".bmp")
+                        PictureBox6.Image?.Dispose()
                         PictureBox6.Image = System.Drawing.Image.FromFile(strFile5)
                     Else
                         If RadioButton3.Checked = True Then
-                            Dim strFile6 As String = System.IO.Path.GetFullPath(Loto7 & ".bmp")
+                            Dim strFile6 As String = System.IO.Path.Combine(MySoft_Path, Loto7 & ".bmp")
+                            PictureBox7.Image?.Dispose()
                             PictureBox7.Image = System.Drawing.Image.FromFile(strFile6)
                         End If
 
@@ -1812,12 +1855,19 @@ Public Class Form1
     Private Sub CALLsetBMP()
 
         LotoNo0 = System.IO.Path.Combine(MySoft_Path, "-.bmp")
+        PictureBox1.Image?.Dispose()
         PictureBox1.Image = System.Drawing.Image.FromFile(LotoNo0)
+        PictureBox2.Image?.Dispose()
         PictureBox2.Image = System.Drawing.Image.FromFile(LotoNo0)
+        PictureBox3.Image?.Dispose()
         PictureBox3.Image = System.Drawing.Image.FromFile(LotoNo0)
+        PictureBox4.Image?.Dispose()
         PictureBox4.Image = System.Drawing.Image.FromFile(LotoNo0)
+        PictureBox5.Image?.Dispose()
         PictureBox5.Image = System.Drawing.Image.FromFile(LotoNo0)
+        PictureBox6.Image?.Dispose()
         PictureBox6.Image = System.Drawing.Image.FromFile(LotoNo0)
+        PictureBox7.Image?.Dispose()
         PictureBox7.Image = System.Drawing.Image.FromFile(LotoNo0)
 
     End Sub

@@ -64,6 +64,7 @@ Public Class Form1Tests
             Dim form = started.Form
             form.RadioButton2.Checked = True
             form.Button1.PerformClick()
+            Dim replaced = form.PictureBox1.Image
             Assert.False(form.Button1.Enabled)
             Assert.InRange(CDate(started.Field("StartTim1")), Date.Now.AddMinutes(-1), Date.Now)
             Assert.Equal(10000, started.Timer(10).Interval)
@@ -74,6 +75,7 @@ Public Class Form1Tests
             Dim numbers = Enumerable.Range(1, 6).Select(Function(n) CInt(started.Field("Loto" & n))).ToList()
             Assert.All(numbers, Sub(number) Assert.InRange(number, 1, 43))
             Assert.Equal(6, numbers.Distinct().Count())
+            Assert.Throws(Of ArgumentException)(Function() replaced.Width)
         End Using
     End Sub
 

@@ -64,11 +64,11 @@ Public Class RuleTests
     End Sub
 
     ''' <summary>
-    ''' A draw button stays off while its start time is under 4 packed hours old.
+    ''' A draw button stays off while its start time is under 4 hours old.
     ''' </summary>
     <Fact>
     Public Sub Cooldown_KeepsAButtonOffUnderFourHours()
-        StartedForm.WriteIni({Date.Now.AddHours(-Math.Min(3, Date.Now.Hour)), Date.Now.AddHours(-4), #1/1/2020#, #1/1/2020#, #1/1/2020#})
+        StartedForm.WriteIni({Date.Now.AddHours(-3), Date.Now.AddHours(-4), #1/1/2020#, #1/1/2020#, #1/1/2020#})
         Using started As New StartedForm()
             started.Form.RadioButton1.Checked = True
             Assert.False(started.Form.Button1.Enabled)

@@ -43,7 +43,6 @@ Friend Class StartedForm
     ''' form is pointed at the folder of the test assembly, where the program's files are copied.
     ''' </summary>
     Public Sub New(Optional show As Boolean = True)
-        Environment.CurrentDirectory = Folder
         SetField("MySoft_Path", Folder)
         Answerer.Start()
         If show Then Form.Show()

@@ -5,7 +5,7 @@
 Public Class Form1
 
     ''' <summary>
-    ''' Version text of this build, read from label2 before the INI file is loaded.
+    ''' Version text of this build, read from Label2 before the INI file is loaded.
     ''' </summary>
     Private LatestVer As String
     ''' <summary>
@@ -71,9 +71,9 @@ Public Class Form1
         Me.Width = 343
         Me.Height = 487
 
-        ' Taken before LOAD_ini_File, which overwrites label2.Text with the Version stored in the
+        ' Taken before LOAD_ini_File, which overwrites Label2.Text with the Version stored in the
         ' INI file. Comparing the two afterwards is how an older INI file is detected.
-        LatestVer = label2.Text
+        LatestVer = Label2.Text
 
         'フォルダーが存在するかを調べる(存在する場合True)
         If System.IO.Directory.Exists(MySoft_Path) = False Then
@@ -195,7 +195,7 @@ Public Class Form1
                     Select Case partVar(0)
 
                         Case "Version"
-                            label2.Text = partVar(1)
+                            Label2.Text = partVar(1)
 
                         Case "Left"
                             Me.Left = Convert.ToInt32(partVar(1))
@@ -265,13 +265,13 @@ Public Class Form1
             sr.Close()
 
             ' True only when the INI file had a Version line that differs from this build's label.
-            ' A file without that line leaves label2.Text unchanged and counts as current. The
+            ' A file without that line leaves Label2.Text unchanged and counts as current. The
             ' file is then rewritten with the new version, so this runs once.
-            If label2.Text <> LatestVer Then
+            If Label2.Text <> LatestVer Then
 
-                Dim oldVer As String = label2.Text
+                Dim oldVer As String = Label2.Text
                 Select Case oldVer
-                    Case label2.Text
+                    Case Label2.Text
                         ' iniFile only feeds the message text below.
                         iniFile = "Loto_1010p_Ver20xxxxxx.ini"
                     Case Else
@@ -282,7 +282,7 @@ Public Class Form1
                "　　　" & "古いファイルは " & iniFile & " に変更します。")
 
                 'iniファイルのバージョンUPアップを最新にする
-                label2.Text = LatestVer
+                Label2.Text = LatestVer
                 ' Form1_Load sets the size again to 343 by 487 after this method returns, so only
                 ' the position reset lasts.
                 Me.Left = 10
@@ -380,7 +380,7 @@ Public Class Form1
 
             'ファイルに書き込む
             sw.WriteLine("[Version]")
-            sw.WriteLine("Version=" & label2.Text)
+            sw.WriteLine("Version=" & Label2.Text)
             sw.WriteLine("[Window Positions]")
             sw.WriteLine("Left=" & Me.Left.ToString)
             sw.WriteLine("Top=" & Me.Top.ToString)
@@ -1919,7 +1919,7 @@ Public Class Form1
     ''' reel timers and draw buttons read. CALLbotanON must come before CALLmatiTimA, which turns
     ''' off again every button still in its cooldown and may end the program.
     ''' </summary>
-    Private Sub RadioButton1_CheckedChanged_1(sender As Object, e As EventArgs) Handles RadioButton1.CheckedChanged
+    Private Sub RadioButton1_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton1.CheckedChanged
         Label4.Text = ""
         PictureBox1.Visible = True
         PictureBox2.Visible = True

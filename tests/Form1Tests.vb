@@ -3,8 +3,7 @@ Imports System.Drawing
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' One test for each of the program's jobs (../shared/jobs.md), run through Form1 as the program
-''' runs it.
+''' One test for each thing the program does, run through Form1 as the program runs it.
 ''' </summary>
 Public Class Form1Tests
 

@@ -245,7 +245,6 @@ Public Class Form1
 
                         Case Else
                             ' Unknown keys are ignored.
-                            partVar(1) = partVar(1)
 
                     End Select
 

@@ -418,49 +418,21 @@ Public Class Form1
     ''' </summary>
     Private Sub CALLmatiTimA()
         Dim JiKan0 As DateTime = Now
-        Dim JiKan1, JiKan1_Y, JiKan1_M, JiKan1_D, JiKan1_H As Integer
-        Dim KuziKan1, KuziKan1_Y, KuziKan1_M, KuziKan1_D, KuziKan1_H As Integer
-        Dim KuziKan2, KuziKan2_Y, KuziKan2_M, KuziKan2_D, KuziKan2_H As Integer
-        Dim KuziKan3, KuziKan3_Y, KuziKan3_M, KuziKan3_D, KuziKan3_H As Integer
-        Dim KuziKan4, KuziKan4_Y, KuziKan4_M, KuziKan4_D, KuziKan4_H As Integer
-        Dim KuziKan5, KuziKan5_Y, KuziKan5_M, KuziKan5_D, KuziKan5_H As Integer
+        Dim JiKan1 As Integer
+        Dim KuziKan1 As Integer
+        Dim KuziKan2 As Integer
+        Dim KuziKan3 As Integer
+        Dim KuziKan4 As Integer
+        Dim KuziKan5 As Integer
 
-        JiKan1_Y = JiKan0.Year 'YYYY
-        JiKan1_M = JiKan0.Month 'M
-        JiKan1_D = JiKan0.Day 'D
-        JiKan1_H = JiKan0.Hour 'H
         ' Counts whole hours since 1 January of year 1, so the difference of two counts is the
         ' hours between them across days and months. Minutes are dropped.
         JiKan1 = JiKan0.Ticks \ TimeSpan.TicksPerHour
 
-        KuziKan1_Y = StartTim1.Year 'YYYY
-        KuziKan1_M = StartTim1.Month 'M
-        KuziKan1_D = StartTim1.Day 'D
-        KuziKan1_H = StartTim1.Hour 'H
         KuziKan1 = StartTim1.Ticks \ TimeSpan.TicksPerHour
-
-        KuziKan2_Y = StartTim2.Year 'YYYY
-        KuziKan2_M = StartTim2.Month 'M
-        KuziKan2_D = StartTim2.Day 'D
-        KuziKan2_H = StartTim2.Hour 'H
         KuziKan2 = StartTim2.Ticks \ TimeSpan.TicksPerHour
-
-        KuziKan3_Y = StartTim3.Year 'YYYY
-        KuziKan3_M = StartTim3.Month 'M
-        KuziKan3_D = StartTim3.Day 'D
-        KuziKan3_H = StartTim3.Hour 'H
         KuziKan3 = StartTim3.Ticks \ TimeSpan.TicksPerHour
-
-        KuziKan4_Y = StartTim4.Year 'YYYY
-        KuziKan4_M = StartTim4.Month 'M
-        KuziKan4_D = StartTim4.Day 'D
-        KuziKan4_H = StartTim4.Hour 'H
         KuziKan4 = StartTim4.Ticks \ TimeSpan.TicksPerHour
-
-        KuziKan5_Y = StartTim5.Year 'YYYY
-        KuziKan5_M = StartTim5.Month 'M
-        KuziKan5_D = StartTim5.Day 'D
-        KuziKan5_H = StartTim5.Hour 'H
         KuziKan5 = StartTim5.Ticks \ TimeSpan.TicksPerHour
 
         'Button1「くじ図開始 ボダン」
